@@ -5,8 +5,9 @@ Imports System.Array
 
 Public Class Form1
     Dim GB As Long = 1073741824
-    Dim tmpTempDrive As String = "C:"
-    Dim tmpIsoDrive As String = "C:"
+    ' The root of the system drive: "C:\" on Windows, "/" where SystemDirectory is empty.
+    Dim tmpTempDrive As String = Path.GetPathRoot(Environment.SystemDirectory & Path.DirectorySeparatorChar)
+    Dim tmpIsoDrive As String = tmpTempDrive
     Dim tmpDirAppend As String
     Dim InvalidChars() As Char = {"\", "/", ":", "*", "?", "<", ">", "|"}
 
@@ -101,30 +102,30 @@ Public Class Form1
 
         tmpDirAppend = BtwnPart1 & "." & BtwnPart2
         tDir = fdTemp.SelectedPath
-        If tDir.Contains(":\") Then
+        If Path.IsPathRooted(tDir) Then
             Dim Drive As DriveInfo
             Dim Temp As Integer
             Try
-                ' Remove(2) keeps only the drive letter and colon. Paths without ":\" are ignored
-                ' entirely.
-                Drive = My.Computer.FileSystem.GetDriveInfo(tDir.Remove(2))
+                ' GetPathRoot keeps only the drive, "C:\" or "/". Paths that are not rooted are
+                ' ignored entirely.
+                Drive = My.Computer.FileSystem.GetDriveInfo(Path.GetPathRoot(tDir))
                 ' A single target needs at least about 1.4 GB free, after the same rounding as in
                 ' Check_Space.
                 Temp = Drive.TotalFreeSpace / GB - 1.4
                 If Temp >= 0 Then
-                    tmpTempDrive = tDir.Remove(2)
+                    tmpTempDrive = Path.GetPathRoot(tDir)
                     If Check_Space() = True Then
                         MsgBox("Not Enough Free Space For ISO And Temp")
                         ' Restores the drive of the temp path already accepted, so later checks
                         ' compare that pair.
-                        tmpTempDrive = txtTemp.Text.Remove(2)
+                        tmpTempDrive = Path.GetPathRoot(txtTemp.Text)
                         Exit Sub
                     Else
                         Dim TmpCnt As Integer = tDir.Length - 1
-                        ' Avoids a doubled backslash when a drive root such as "D:\" is picked.
-                        If tDir(TmpCnt) = "\" Then
+                        ' Avoids a doubled separator when a root such as "D:\" or "/" is picked.
+                        If tDir(TmpCnt) = Path.DirectorySeparatorChar Then
                             finalDir = tDir & tmpDirAppend
-                        Else : finalDir = tDir & "\" & tmpDirAppend
+                        Else : finalDir = tDir & Path.DirectorySeparatorChar & tmpDirAppend
                         End If
 
                         txtTemp.Text = finalDir
@@ -143,18 +144,18 @@ Public Class Form1
 
         tIso = SaveISO.FileName
 
-        If tIso.Contains(":\") Then
+        If Path.IsPathRooted(tIso) Then
             Dim Drive As DriveInfo
             Dim Temp As Integer
             Try
-                Drive = My.Computer.FileSystem.GetDriveInfo(tIso.Remove(2))
+                Drive = My.Computer.FileSystem.GetDriveInfo(Path.GetPathRoot(tIso))
                 Temp = Drive.TotalFreeSpace / GB - 1.4
                 If Temp >= 0 Then
-                    tmpIsoDrive = tIso.Remove(2)
+                    tmpIsoDrive = Path.GetPathRoot(tIso)
                     If Check_Space() = True Then
                         MsgBox("Not Enough Free Space For ISO And Temp")
                         ' Restores the drive of the output path already accepted.
-                        tmpIsoDrive = txtISO.Text.Remove(2)
+                        tmpIsoDrive = Path.GetPathRoot(txtISO.Text)
                         Exit Sub
                     Else
                         If tIso.EndsWith("iso") = True Then txtISO.Text = tIso Else txtISO.Text = tIso & ".iso"
@@ -179,6 +180,7 @@ Public Class Form1
         If show_it = MsgBoxResult.Yes Then
 
             MsgBox("Screen may freeze, do not close")
+            Dialog = New Status_Box
             Dialog.Show()
             X1 = My.Computer.Screen.WorkingArea.Width / 2 - 100
             y1 = My.Computer.Screen.WorkingArea.Height / 2 - 100
@@ -292,8 +294,10 @@ Public Class Form1
         BtwnPart2 = BtwnPart2.Replace(" ", ".")
 
         tmpDirAppend = BtwnPart1 & "." & BtwnPart2
-        ' Each session defaults to a fresh timestamped folder under C:\Temp.
-        txtTemp.Text = "C:\Temp\" & tmpDirAppend
+        ' Each session defaults to a fresh timestamped folder under Temp, and to BootImage.iso, at
+        ' the root of the system drive.
+        txtTemp.Text = Path.Combine(tmpTempDrive, "Temp", tmpDirAppend)
+        txtISO.Text = Path.Combine(tmpIsoDrive, "BootImage.iso")
 
     End Sub
 
@@ -314,8 +318,8 @@ Public Class Form1
         If Parent_Node.Text = "Root" Then
             My.Computer.FileSystem.CreateDirectory(Current_Dir)
         Else
-            My.Computer.FileSystem.CreateDirectory(Current_Dir & "\" & Parent_Node.Text)
-            Current_Dir = Current_Dir & "\" & Parent_Node.Text
+            My.Computer.FileSystem.CreateDirectory(Path.Combine(Current_Dir, Parent_Node.Text))
+            Current_Dir = Path.Combine(Current_Dir, Parent_Node.Text)
         End If
 
         For i = 0 To NodeCount
@@ -323,9 +327,9 @@ Public Class Form1
                 Process_Node(Parent_Node.Nodes.Item(i), Current_Dir)
             Else
                 Current_Folder = Parent_Node.Nodes.Item(i).Text
-                ' The leading backslash is kept, so "C:\a\b.bin" gives "\b.bin" and can be
-                ' appended directly to Current_Dir.
-                Last_Folder = Current_Folder.Remove(0, Current_Folder.LastIndexOf("\"))
+                ' The leading separator is kept, so "C:\a\b.bin" gives "\b.bin" and "/a/b.bin" gives
+                ' "/b.bin", which can be appended directly to Current_Dir.
+                Last_Folder = Current_Folder.Remove(0, Current_Folder.LastIndexOf(Path.DirectorySeparatorChar))
                 My.Computer.FileSystem.CopyFile(Parent_Node.Nodes.Item(i).Text, Current_Dir & Last_Folder, True)
             End If
         Next
@@ -357,7 +361,7 @@ Public Class Form1
     End Sub
 
     Private Sub Copy_DOL()
-        My.Computer.FileSystem.CopyFile(txtDOL.Text, txtTemp.Text & "\bootldr.dol", True)
+        My.Computer.FileSystem.CopyFile(txtDOL.Text, Path.Combine(txtTemp.Text, "bootldr.dol"), True)
         Dialog.Step3.Visible = True
         Ready += 1
 
@@ -368,7 +372,7 @@ Public Class Form1
 
         Dim RandomProc As System.IO.StreamReader
         ' Embedded resource names carry the root namespace as a prefix.
-        RandomProc = New IO.StreamReader(System.Reflection.Assembly.GetEntryAssembly().GetManifestResourceStream("GC_Bootable_Disc_GUI." & File_Name))
+        RandomProc = New IO.StreamReader(System.Reflection.Assembly.GetExecutingAssembly().GetManifestResourceStream("GC_Bootable_Disc_GUI." & File_Name))
         ' FileSize is the last index, so the inclusive bound makes ExeBin exactly as long as the
         ' resource.
         Dim FileSize As Integer = RandomProc.BaseStream.Length - 1
@@ -405,23 +409,23 @@ Public Class Form1
         ' re-shows the form hidden by btnGO_Click.
         If txtDOL.Text.EndsWith("dol") = True Then
         Else : MsgBox("Please select a valid dol file")
-            Me.Show()
-            Dialog.Close()
+            Invoke(New MethodInvoker(AddressOf Me.Show))
+            Invoke(New MethodInvoker(AddressOf Dialog.Close))
             Exit Sub
         End If
 
         If Check_Space() = True Then
             MsgBox("Not Enough Space on current device for Temp and ISO")
-            Me.Show()
-            Dialog.Close()
+            Invoke(New MethodInvoker(AddressOf Me.Show))
+            Invoke(New MethodInvoker(AddressOf Dialog.Close))
             Exit Sub
         End If
 
         ' The title is rejected if it has path characters or either quote mark.
         If txtTitle.Text.IndexOfAny(InvalidChars) > -1 OrElse txtTitle.Text.IndexOfAny(New Char() {"'"c, """"c}) > -1 Then
             MsgBox("Invalid entry in Title of disc")
-            Me.Show()
-            Dialog.Close()
+            Invoke(New MethodInvoker(AddressOf Me.Show))
+            Invoke(New MethodInvoker(AddressOf Dialog.Close))
             Exit Sub
         End If
 
@@ -435,11 +439,11 @@ Public Class Form1
             ' deletions.
             CurrentSize = 0 : Process_Node_Size(TreeCD.TopNode)
             SpaceLeft = (MaxSize - CurrentSize)
-            Dim tmpFileInfo As IO.FileInfo = My.Computer.FileSystem.GetFileInfo(txtTemp.Text & "\bootldr.dol")
+            Dim tmpFileInfo As IO.FileInfo = My.Computer.FileSystem.GetFileInfo(Path.Combine(txtTemp.Text, "bootldr.dol"))
             ' Worked numbers: 1,459,978,240 - 1,000,000,000 of files - 500,000 DOL - 32,768 -
             ' 10,000,000 = 449,445,472 bytes of padding.
             SpaceLeft = SpaceLeft - tmpFileInfo.Length - 32768 - 10000000
-            If SpaceLeft > 1024 Then Make_dummy(SpaceLeft, txtTemp.Text & "\!!!.dum")
+            If SpaceLeft > 1024 Then Make_dummy(SpaceLeft, Path.Combine(txtTemp.Text, "!!!.dum"))
         End If
 
 
@@ -448,19 +452,19 @@ Public Class Form1
 
         ' The tool and its DLL are written side by side so the executable can load the DLL. Both
         ' are deleted at the end of the run.
-        Extract_Bin("mkisofs.exe", Current_Dir & "\mkisofs.exe")
-        Extract_Bin("cygwin1.dll", Current_Dir & "\cygwin1.dll")
+        Extract_Bin("mkisofs.exe", Path.Combine(Current_Dir, "mkisofs.exe"))
+        Extract_Bin("cygwin1.dll", Path.Combine(Current_Dir, "cygwin1.dll"))
 
         Dialog.Step4.Visible = True
         Dialog.Refresh()
-        Extract_Bin("gbi.hdr", txtTemp.Text & "\gbi.hdr")
+        Extract_Bin("gbi.hdr", Path.Combine(txtTemp.Text, "gbi.hdr"))
         Dialog.Step5.Visible = True
         Dialog.Refresh()
         TimeMe(200)
         ' The title sits inside single quotes on the command line, which is why quotes are
         ' rejected earlier. Waiting is True, so this blocks until the builder exits. "-b
         ' bootldr.dol" is relative to the temp folder, so Copy_DOL must run first.
-        Shell("""" & Current_Dir & "\mkisofs.exe"" -R -J -V '" & txtTitle.Text & "' -G """ & txtTemp.Text & "\gbi.hdr"" -no-emul-boot -b bootldr.dol -o """ & txtISO.Text & """ """ & txtTemp.Text & """", vbHide, True)
+        Shell("""" & Path.Combine(Current_Dir, "mkisofs.exe") & """ -R -J -V '" & txtTitle.Text & "' -G """ & Path.Combine(txtTemp.Text, "gbi.hdr") & """ -no-emul-boot -b bootldr.dol -o """ & txtISO.Text & """ """ & txtTemp.Text & """", vbHide, True)
 
         Dialog.Step6.Visible = True
         Dialog.Refresh()
@@ -472,11 +476,11 @@ Public Class Form1
         TimeMe(200)
         Dialog.Button1.Visible = True
         TimeMe(200)
-        My.Computer.FileSystem.DeleteFile(Current_Dir & "\mkisofs.exe")
-        My.Computer.FileSystem.DeleteFile(Current_Dir & "\cygwin1.dll")
-        Me.Show()
+        My.Computer.FileSystem.DeleteFile(Path.Combine(Current_Dir, "mkisofs.exe"))
+        My.Computer.FileSystem.DeleteFile(Path.Combine(Current_Dir, "cygwin1.dll"))
+        Invoke(New MethodInvoker(AddressOf Me.Show))
         MsgBox("DONE!")
-        Dialog.Close()
+        Invoke(New MethodInvoker(AddressOf Dialog.Close))
 
     End Sub
 
