@@ -48,6 +48,11 @@ Module Boxes
         Return Pick(Main, "fdAddFiles_FileOk")
     End Function
 
+    ' Add Folder, with Name typed into the InputBox.
+    Function AddFolder(ByVal Main As GC_Bootable_Disc_GUI.Form1, ByVal Name As String) As List(Of String)
+        Return Answer(Sub() Main.btnFolders.PerformClick(), Name)
+    End Function
+
     ' A new empty folder under the system's temp folder.
     Function Scratch() As String
         Dim Work = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())

@@ -37,7 +37,7 @@ Public Class Form1Tests
             Assert.Equal({A & " is already in this directory"}, AddFile(Main, A))
             Assert.Equal({"File " & Big & " is too large to be added to image"}, AddFile(Main, Big))
 
-            Answer(Sub() Main.btnFolders.PerformClick(), "Data")
+            AddFolder(Main, "Data")
             Main.TreeCD.SelectedNode = Root.Nodes(2)
             Assert.Empty(AddFile(Main, A))
             Assert.Equal(A, Root.Nodes(2).Nodes(0).Text)
@@ -48,26 +48,25 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Sub AddFolder()
+    Sub AddFolders()
         Using Main As New Form1
             Main.Show()
             Dim Root = Main.TreeCD.Nodes(0)
-            Dim Add = Function(Name As String) Answer(Sub() Main.btnFolders.PerformClick(), Name)
-            Add("Data")
+            AddFolder(Main, "Data")
             Assert.Equal("Data", Root.Nodes(0).Text)
             Assert.Equal("Folder", Root.Nodes(0).Tag)
-            Assert.Equal({"Invalid Entry"}, Add("Bad:Name"))
-            Assert.Equal({"Data is already in this directory"}, Add("Data"))
+            Assert.Equal({"Invalid Entry"}, AddFolder(Main, "Bad:Name"))
+            Assert.Equal({"Data is already in this directory"}, AddFolder(Main, "Data"))
             Answer(Sub() Main.btnFolders.PerformClick(), "Cancelled", DialogResult.Cancel)
             Assert.Equal(1, Root.Nodes.Count)
 
             Main.TreeCD.SelectedNode = Root.Nodes(0)
-            Add("Inner")
+            AddFolder(Main, "Inner")
             Assert.Equal("Inner", Root.Nodes(0).Nodes(0).Text)
             ' With a file selected, the folder goes beside it.
             AddFile(Main, GetType(Form1Tests).Assembly.Location)
             Main.TreeCD.SelectedNode = Root.Nodes(0).Nodes(1)
-            Add("Beside")
+            AddFolder(Main, "Beside")
             Assert.Equal("Beside", Root.Nodes(0).Nodes(2).Text)
         End Using
     End Sub
@@ -82,7 +81,7 @@ Public Class Form1Tests
             Dim Root = Main.TreeCD.Nodes(0)
             Assert.Equal({"Cannot delete Root"}, Answer(Sub() Main.btnDelete.PerformClick()))
             AddFile(Main, A)
-            Answer(Sub() Main.btnFolders.PerformClick(), "Data")
+            AddFolder(Main, "Data")
             Main.TreeCD.SelectedNode = Root.Nodes(1)
             AddFile(Main, A)
             AddFile(Main, B)

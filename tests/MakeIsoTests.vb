@@ -29,8 +29,7 @@ Public Class MakeIsoTests
 
     <Fact>
     Sub MakesTheImage()
-        Dim Work = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
-        Directory.CreateDirectory(Work)
+        Dim Work = Scratch()
         Dim Iso = Path.Combine(Work, "out.iso"), TempDir As String
         File.WriteAllText(Path.Combine(Work, "a.txt"), "alpha")
         File.WriteAllText(Path.Combine(Work, "b.txt"), "beta")
@@ -43,12 +42,10 @@ Public Class MakeIsoTests
             TempDir = Main.txtTemp.Text
             Main.SaveISO.FileName = Iso
             Pick(Main, "SaveISO_FileOk")
-            Main.fdAddFiles.FileName = Path.Combine(Work, "a.txt")
-            Pick(Main, "fdAddFiles_FileOk")
-            Answer(Sub() Main.btnFolders.PerformClick(), "Sub")
+            AddFile(Main, Path.Combine(Work, "a.txt"))
+            AddFolder(Main, "Sub")
             Main.TreeCD.SelectedNode = Main.TreeCD.Nodes(0).Nodes(1)
-            Main.fdAddFiles.FileName = Path.Combine(Work, "b.txt")
-            Pick(Main, "fdAddFiles_FileOk")
+            AddFile(Main, Path.Combine(Work, "b.txt"))
 
             Assert.Contains("Please select a valid dol file", MakeIso(Main))
             Main.fdDOL.FileName = Path.Combine(Work, "boot.dol")
