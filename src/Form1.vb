@@ -37,7 +37,7 @@ Public Class Form1
         ' The tree is re-summed from scratch because the removed node may be a folder with many
         ' files.
         CurrentSize = 0
-        Process_Node_Size(TreeCD.TopNode)
+        Process_Node_Size(TreeCD.Nodes(0))
         Redraw_PB()
     End Sub
 
@@ -73,15 +73,14 @@ Public Class Form1
 
     Private Function Check_Space() As Boolean
         Dim Drive As DriveInfo
-        Dim Temp As Integer
+        Dim Temp As Double
 
 
         If tmpTempDrive = tmpIsoDrive Then
             Drive = My.Computer.FileSystem.GetDriveInfo(tmpTempDrive)
             ' Check_Space returns True when space is short. Only the drives are compared, so when
             ' temp and output are on different drives nothing is checked and False is returned.
-            ' Converting to Integer rounds, so 2.4 GB free gives -0.5, which rounds to 0 and
-            ' counts as enough.
+            ' Temp is not rounded, so 2.4 GB free gives -0.5 and counts as short.
             Temp = Drive.TotalFreeSpace / GB - 2.9
             If Temp >= 0 Then
                 Return False
@@ -104,13 +103,12 @@ Public Class Form1
         tDir = fdTemp.SelectedPath
         If Path.IsPathRooted(tDir) Then
             Dim Drive As DriveInfo
-            Dim Temp As Integer
+            Dim Temp As Double
             Try
                 ' GetPathRoot keeps only the drive, "C:\" or "/". Paths that are not rooted are
                 ' ignored entirely.
                 Drive = My.Computer.FileSystem.GetDriveInfo(Path.GetPathRoot(tDir))
-                ' A single target needs at least about 1.4 GB free, after the same rounding as in
-                ' Check_Space.
+                ' A single target needs at least 1.4 GB free.
                 Temp = Drive.TotalFreeSpace / GB - 1.4
                 If Temp >= 0 Then
                     tmpTempDrive = Path.GetPathRoot(tDir)
@@ -146,7 +144,7 @@ Public Class Form1
 
         If Path.IsPathRooted(tIso) Then
             Dim Drive As DriveInfo
-            Dim Temp As Integer
+            Dim Temp As Double
             Try
                 Drive = My.Computer.FileSystem.GetDriveInfo(Path.GetPathRoot(tIso))
                 Temp = Drive.TotalFreeSpace / GB - 1.4
@@ -211,9 +209,9 @@ Public Class Form1
             ' Check for duplicate file names in this folder
             For Fcount = 0 To Ncount - 1
                 checkName = treeAddNode.Nodes(Fcount).Text
-                ' Full source paths are compared, so the same file name taken from two source
-                ' folders passes this check.
-                If checkName = pathName Then
+                ' Names are compared, not full source paths, because both would be copied to the
+                ' same file in this folder.
+                If Path.GetFileName(checkName) = Path.GetFileName(pathName) Then
                     Dup += 1
                 End If
             Next
@@ -267,7 +265,7 @@ Public Class Form1
                 ' Check for duplicate node names in this folder
                 For Fcount = 0 To Ncount - 1
                     checkName = treeAddNode.Nodes.Item(Fcount).Text
-                    If checkName = treeNodeName Then
+                    If Path.GetFileName(checkName) = treeNodeName Then
                         Dup += 1
                     End If
                 Next
@@ -304,8 +302,8 @@ Public Class Form1
 
     Private Sub Copy_To_Temp()
         Dim Dest = txtTemp.Text
-        Process_Node(TreeCD.TopNode, Dest)
-        Dialog.Step2.Visible = True
+        Process_Node(TreeCD.Nodes(0), Dest)
+        Invoke(New MethodInvoker(Sub() Dialog.Step2.Visible = True))
         Ready += 1
     End Sub
 
@@ -362,7 +360,7 @@ Public Class Form1
 
     Private Sub Copy_DOL()
         My.Computer.FileSystem.CopyFile(txtDOL.Text, Path.Combine(txtTemp.Text, "bootldr.dol"), True)
-        Dialog.Step3.Visible = True
+        Invoke(New MethodInvoker(Sub() Dialog.Step3.Visible = True))
         Ready += 1
 
     End Sub
@@ -373,14 +371,17 @@ Public Class Form1
         Dim RandomProc As System.IO.StreamReader
         ' Embedded resource names carry the root namespace as a prefix.
         RandomProc = New IO.StreamReader(System.Reflection.Assembly.GetExecutingAssembly().GetManifestResourceStream("GC_Bootable_Disc_GUI." & File_Name))
-        ' FileSize is the last index, so the inclusive bound makes ExeBin exactly as long as the
-        ' resource.
-        Dim FileSize As Integer = RandomProc.BaseStream.Length - 1
-        Dim ExeBin(FileSize) As Byte
-        RandomProc.BaseStream.Read(ExeBin, 0, _
-           FileSize + 1)
-        My.Computer.FileSystem.WriteAllBytes(Destination, ExeBin, False)
-        RandomProc.Close()
+        Try
+            ' FileSize is the last index, so the inclusive bound makes ExeBin exactly as long as the
+            ' resource.
+            Dim FileSize As Integer = RandomProc.BaseStream.Length - 1
+            Dim ExeBin(FileSize) As Byte
+            RandomProc.BaseStream.Read(ExeBin, 0, _
+               FileSize + 1)
+            My.Computer.FileSystem.WriteAllBytes(Destination, ExeBin, False)
+        Finally
+            RandomProc.Close()
+        End Try
         RandomProc = Nothing
 
 
@@ -408,14 +409,14 @@ Public Class Form1
         ' txtDOL starts with prompt text, so this runs again before any copying. Every early exit
         ' re-shows the form hidden by btnGO_Click.
         If txtDOL.Text.EndsWith("dol") = True Then
-        Else : MsgBox("Please select a valid dol file")
+        Else : Invoke(New MethodInvoker(Sub() MsgBox("Please select a valid dol file")))
             Invoke(New MethodInvoker(AddressOf Me.Show))
             Invoke(New MethodInvoker(AddressOf Dialog.Close))
             Exit Sub
         End If
 
         If Check_Space() = True Then
-            MsgBox("Not Enough Space on current device for Temp and ISO")
+            Invoke(New MethodInvoker(Sub() MsgBox("Not Enough Space on current device for Temp and ISO")))
             Invoke(New MethodInvoker(AddressOf Me.Show))
             Invoke(New MethodInvoker(AddressOf Dialog.Close))
             Exit Sub
@@ -423,21 +424,21 @@ Public Class Form1
 
         ' The title is rejected if it has path characters or either quote mark.
         If txtTitle.Text.IndexOfAny(InvalidChars) > -1 OrElse txtTitle.Text.IndexOfAny(New Char() {"'"c, """"c}) > -1 Then
-            MsgBox("Invalid entry in Title of disc")
+            Invoke(New MethodInvoker(Sub() MsgBox("Invalid entry in Title of disc")))
             Invoke(New MethodInvoker(AddressOf Me.Show))
             Invoke(New MethodInvoker(AddressOf Dialog.Close))
             Exit Sub
         End If
 
-        Dialog.Step1.Visible = True
+        Invoke(New MethodInvoker(Sub() Dialog.Step1.Visible = True))
 
         Copy_To_Temp()
         Copy_DOL()
-        Dialog.Refresh()
+        Invoke(New MethodInvoker(AddressOf Dialog.Refresh))
         If chkSize.Checked = True Then
             ' The total is rebuilt from the tree because CurrentSize may not match after
             ' deletions.
-            CurrentSize = 0 : Process_Node_Size(TreeCD.TopNode)
+            CurrentSize = 0 : Process_Node_Size(TreeCD.Nodes(0))
             SpaceLeft = (MaxSize - CurrentSize)
             Dim tmpFileInfo As IO.FileInfo = My.Computer.FileSystem.GetFileInfo(Path.Combine(txtTemp.Text, "bootldr.dol"))
             ' Worked numbers: 1,459,978,240 - 1,000,000,000 of files - 500,000 DOL - 32,768 -
@@ -447,39 +448,39 @@ Public Class Form1
         End If
 
 
-        Dialog.Step8.Visible = True
-        Dialog.Refresh()
+        Invoke(New MethodInvoker(Sub() Dialog.Step8.Visible = True))
+        Invoke(New MethodInvoker(AddressOf Dialog.Refresh))
 
         ' The tool and its DLL are written side by side so the executable can load the DLL. Both
         ' are deleted at the end of the run.
         Extract_Bin("mkisofs.exe", Path.Combine(Current_Dir, "mkisofs.exe"))
         Extract_Bin("cygwin1.dll", Path.Combine(Current_Dir, "cygwin1.dll"))
 
-        Dialog.Step4.Visible = True
-        Dialog.Refresh()
+        Invoke(New MethodInvoker(Sub() Dialog.Step4.Visible = True))
+        Invoke(New MethodInvoker(AddressOf Dialog.Refresh))
         Extract_Bin("gbi.hdr", Path.Combine(txtTemp.Text, "gbi.hdr"))
-        Dialog.Step5.Visible = True
-        Dialog.Refresh()
+        Invoke(New MethodInvoker(Sub() Dialog.Step5.Visible = True))
+        Invoke(New MethodInvoker(AddressOf Dialog.Refresh))
         TimeMe(200)
         ' The title sits inside single quotes on the command line, which is why quotes are
         ' rejected earlier. Waiting is True, so this blocks until the builder exits. "-b
         ' bootldr.dol" is relative to the temp folder, so Copy_DOL must run first.
         Shell("""" & Path.Combine(Current_Dir, "mkisofs.exe") & """ -R -J -V '" & txtTitle.Text & "' -G """ & Path.Combine(txtTemp.Text, "gbi.hdr") & """ -no-emul-boot -b bootldr.dol -o """ & txtISO.Text & """ """ & txtTemp.Text & """", vbHide, True)
 
-        Dialog.Step6.Visible = True
-        Dialog.Refresh()
+        Invoke(New MethodInvoker(Sub() Dialog.Step6.Visible = True))
+        Invoke(New MethodInvoker(AddressOf Dialog.Refresh))
         TimeMe(200)
         ' The whole temp tree is removed, including the copied DOL and gbi.hdr.
         If chkTemp.Checked = True Then My.Computer.FileSystem.DeleteDirectory(txtTemp.Text, FileIO.DeleteDirectoryOption.DeleteAllContents)
-        Dialog.Step7.Visible = True
-        Dialog.Refresh()
+        Invoke(New MethodInvoker(Sub() Dialog.Step7.Visible = True))
+        Invoke(New MethodInvoker(AddressOf Dialog.Refresh))
         TimeMe(200)
-        Dialog.Button1.Visible = True
+        Invoke(New MethodInvoker(Sub() Dialog.Button1.Visible = True))
         TimeMe(200)
         My.Computer.FileSystem.DeleteFile(Path.Combine(Current_Dir, "mkisofs.exe"))
         My.Computer.FileSystem.DeleteFile(Path.Combine(Current_Dir, "cygwin1.dll"))
         Invoke(New MethodInvoker(AddressOf Me.Show))
-        MsgBox("DONE!")
+        Invoke(New MethodInvoker(Sub() MsgBox("DONE!")))
         Invoke(New MethodInvoker(AddressOf Dialog.Close))
 
     End Sub

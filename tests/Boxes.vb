@@ -53,6 +53,16 @@ Module Boxes
         Return Answer(Sub() Main.btnFolders.PerformClick(), Name)
     End Function
 
+    ' Adds nine folders under Root, so that the tree scrolls, and scrolls it down to the last.
+    Sub ScrollDown(ByVal Main As GC_Bootable_Disc_GUI.Form1)
+        Dim Root = Main.TreeCD.Nodes(0)
+        Main.TreeCD.SelectedNode = Root
+        For Each Name In {"F1", "F2", "F3", "F4", "F5", "F6", "F7", "F8", "F9"}
+            AddFolder(Main, Name)
+        Next
+        Main.TreeCD.TopNode = Root.LastNode
+    End Sub
+
     ' A new empty folder under the system's temp folder.
     Function Scratch() As String
         Dim Work = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())

@@ -18,7 +18,9 @@ Public Class Form1Tests
     <Fact>
     Sub AddFiles()
         Dim Work = Scratch(), A = Path.Combine(Work, "a.txt"), B = Path.Combine(Work, "b.txt"), Big = Path.Combine(Work, "big.bin")
+        Dim Other = Path.Combine(Scratch(), "a.txt")
         File.WriteAllText(A, "alpha")
+        File.WriteAllText(Other, "other")
         File.WriteAllText(B, "beta")
         Using Sparse As New FileStream(Big, FileMode.Create)
             Sparse.SetLength(1459978240 - 9)
@@ -35,6 +37,8 @@ Public Class Form1Tests
             ' With a file selected, the pick goes beside it, where it is already.
             Main.TreeCD.SelectedNode = Root.Nodes(0)
             Assert.Equal({A & " is already in this directory"}, AddFile(Main, A))
+            ' The same name from another folder would overwrite it in the image.
+            Assert.Equal({Other & " is already in this directory"}, AddFile(Main, Other))
             Assert.Equal({"File " & Big & " is too large to be added to image"}, AddFile(Main, Big))
 
             AddFolder(Main, "Data")
@@ -45,6 +49,7 @@ Public Class Form1Tests
             Assert.Equal(14, Main.PBData.Value)
         End Using
         Directory.Delete(Work, True)
+        Directory.Delete(Path.GetDirectoryName(Other), True)
     End Sub
 
     <Fact>
@@ -68,6 +73,7 @@ Public Class Form1Tests
             Main.TreeCD.SelectedNode = Root.Nodes(0).Nodes(1)
             AddFolder(Main, "Beside")
             Assert.Equal("Beside", Root.Nodes(0).Nodes(2).Text)
+            Assert.Equal({"GCBootableDiscGUI.Tests.dll is already in this directory"}, AddFolder(Main, "GCBootableDiscGUI.Tests.dll"))
         End Using
     End Sub
 
@@ -87,9 +93,11 @@ Public Class Form1Tests
             AddFile(Main, B)
             Assert.Equal(14, Main.PBData.Value)
 
+            ' Scrolled down: the whole tree is still summed, from Root.
+            ScrollDown(Main)
             Main.TreeCD.SelectedNode = Root.Nodes(1)
             Main.btnDelete.PerformClick()
-            Assert.Equal(1, Root.Nodes.Count)
+            Assert.Equal(10, Root.Nodes.Count)
             Assert.Equal(5, Main.PBData.Value)
         End Using
         Directory.Delete(Work, True)

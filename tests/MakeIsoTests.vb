@@ -34,6 +34,8 @@ Public Class MakeIsoTests
         File.WriteAllText(Path.Combine(Work, "a.txt"), "alpha")
         File.WriteAllText(Path.Combine(Work, "b.txt"), "beta")
         File.WriteAllBytes(Path.Combine(Work, "boot.dol"), New Byte(4095) {})
+        ' As under a debugger: a control touched from the build's thread throws.
+        Control.CheckForIllegalCrossThreadCalls = True
         Using Main As New Form1
             Main.Show()
             Main.chkSize.Checked = False
@@ -55,9 +57,12 @@ Public Class MakeIsoTests
             Assert.False(File.Exists(Iso))
 
             Main.txtTitle.Text = "My Disc"
+            ' Scrolled down: the whole tree is still built, from Root.
+            ScrollDown(Main)
             Assert.Contains("DONE!", MakeIso(Main))
             Assert.True(Main.Visible)
         End Using
+        Control.CheckForIllegalCrossThreadCalls = False
         Assert.Contains("Volume id: My Disc", Isoinfo("-d -i """ & Iso & """"))
         Dim Files = Isoinfo("-f -R -i """ & Iso & """")
         For Each Name In {"/a.txt", "/Sub/b.txt", "/bootldr.dol"}
