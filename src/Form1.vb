@@ -309,7 +309,7 @@ Public Class Form1
 
     Private Sub Process_Node(ByVal Parent_Node As TreeNode, ByVal Current_Dir As String)
         Dim NodeCount As Integer = Parent_Node.Nodes.Count - 1
-        Dim Current_Folder, Last_Folder As String
+        Dim Source_File, File_Name As String
 
         ' Root maps to the temp folder itself. Every other folder node becomes a subdirectory
         ' named by its Text.
@@ -324,11 +324,11 @@ Public Class Form1
             If Parent_Node.Nodes.Item(i).Tag = "Folder" Then
                 Process_Node(Parent_Node.Nodes.Item(i), Current_Dir)
             Else
-                Current_Folder = Parent_Node.Nodes.Item(i).Text
+                Source_File = Parent_Node.Nodes.Item(i).Text
                 ' The leading separator is kept, so "C:\a\b.bin" gives "\b.bin" and "/a/b.bin" gives
                 ' "/b.bin", which can be appended directly to Current_Dir.
-                Last_Folder = Current_Folder.Remove(0, Current_Folder.LastIndexOf(Path.DirectorySeparatorChar))
-                My.Computer.FileSystem.CopyFile(Parent_Node.Nodes.Item(i).Text, Current_Dir & Last_Folder, True)
+                File_Name = Source_File.Remove(0, Source_File.LastIndexOf(Path.DirectorySeparatorChar))
+                My.Computer.FileSystem.CopyFile(Parent_Node.Nodes.Item(i).Text, Current_Dir & File_Name, True)
             End If
         Next
     End Sub
@@ -368,21 +368,20 @@ Public Class Form1
     Private Sub Extract_Bin(ByVal File_Name As String, ByVal Destination As String)
         Dim Count As Integer = 0
 
-        Dim RandomProc As System.IO.StreamReader
+        Dim ResourceReader As System.IO.StreamReader
         ' Embedded resource names carry the root namespace as a prefix.
-        RandomProc = New IO.StreamReader(System.Reflection.Assembly.GetExecutingAssembly().GetManifestResourceStream("GC_Bootable_Disc_GUI." & File_Name))
+        ResourceReader = New IO.StreamReader(System.Reflection.Assembly.GetExecutingAssembly().GetManifestResourceStream("GC_Bootable_Disc_GUI." & File_Name))
         Try
-            ' FileSize is the last index, so the inclusive bound makes ExeBin exactly as long as the
-            ' resource.
-            Dim FileSize As Integer = RandomProc.BaseStream.Length - 1
-            Dim ExeBin(FileSize) As Byte
-            RandomProc.BaseStream.Read(ExeBin, 0, _
-               FileSize + 1)
+            ' LastIndex is the inclusive bound, so ExeBin is exactly as long as the resource.
+            Dim LastIndex As Integer = ResourceReader.BaseStream.Length - 1
+            Dim ExeBin(LastIndex) As Byte
+            ResourceReader.BaseStream.Read(ExeBin, 0, _
+               LastIndex + 1)
             My.Computer.FileSystem.WriteAllBytes(Destination, ExeBin, False)
         Finally
-            RandomProc.Close()
+            ResourceReader.Close()
         End Try
-        RandomProc = Nothing
+        ResourceReader = Nothing
 
 
     End Sub
