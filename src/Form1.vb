@@ -15,7 +15,7 @@ Public Class Form1
     ''' MaxSize must equal PBData.Maximum. Redraw_PB sets Value to CurrentSize, so any total above
     ''' Maximum makes it throw.
     ''' </summary>
-    Dim CurrentSize = 0, CurrentPt = 0, MaxSize = 1459978240, SpaceLeft = 1459978240
+    Dim CurrentSize = 0, CurrentPt = 0, MaxSize = 1459978240, SpaceLeft = MaxSize
     Dim Current_Dir As String = Directory.GetCurrentDirectory()
     Dim Dialog As New Status_Box
     Dim Ready As Integer = 0
@@ -172,7 +172,6 @@ Public Class Form1
         Dim show_it As MsgBoxResult
         Dim IsoThread As New Threading.Thread(AddressOf Do_ISO)
         Dim X1, y1 As Integer
-        show_it = Nothing
 
         show_it = MsgBox("Continue? May take from 3 minutes to 10 minutes, do not interupt process", MsgBoxStyle.YesNo, "Continue?")
         If show_it = MsgBoxResult.Yes Then
@@ -192,7 +191,6 @@ Public Class Form1
     Private Sub fdAddFiles_FileOk(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles fdAddFiles.FileOk
 
         Dim pathName As String
-        Dim newNode As New TreeNode
         Dim treeAddNode As TreeNode
         ' New items go into the selected folder, or beside the selected file.
         If TreeCD.SelectedNode.Tag = "Folder" Then
@@ -250,7 +248,7 @@ Public Class Form1
             treeAddNode = TreeCD.SelectedNode.Parent
         End If
 
-        treeNodeName = InputBox("Enter folder name to add under folder named " & treeAddNode.Text.ToString, "Enter name", "New_Folder")
+        treeNodeName = InputBox("Enter folder name to add under folder named " & treeAddNode.Text, "Enter name", "New_Folder")
 
         ' A cancelled InputBox returns an empty string, and nothing is added.
         If treeNodeName.Length >= 1 Then
@@ -366,8 +364,6 @@ Public Class Form1
     End Sub
 
     Private Sub Extract_Bin(ByVal File_Name As String, ByVal Destination As String)
-        Dim Count As Integer = 0
-
         Dim ResourceReader As System.IO.StreamReader
         ' Embedded resource names carry the root namespace as a prefix.
         ResourceReader = New IO.StreamReader(System.Reflection.Assembly.GetExecutingAssembly().GetManifestResourceStream("GC_Bootable_Disc_GUI." & File_Name))
@@ -387,19 +383,17 @@ Public Class Form1
     End Sub
 
     Private Sub TimeMe(ByVal wait As Integer)
-        Dim NextTime As Integer = wait
         Dim NextMill As Integer
         Dim Mill As Date = Date.Now
 
         ' Busy-waits on the millisecond field of the clock. The target is capped at 950 so it can
         ' be reached within the current second. If the clock already reads past 950, it returns at
         ' once.
-        NextMill = NextTime + Mill.Millisecond
+        NextMill = wait + Mill.Millisecond
         If NextMill > 950 Then NextMill = 950
-        Dim Temp As Integer = NextMill
         Do
             Mill = Date.Now
-        Loop While Temp > Mill.Millisecond
+        Loop While NextMill > Mill.Millisecond
     End Sub
 
     Private Sub Do_ISO()
@@ -486,7 +480,7 @@ Public Class Form1
 
     Private Sub Make_dummy(ByVal Size As Integer, ByVal Name As String)
         Dim Temp(5120) As Byte
-        Dim ByteFill As Byte = Byte.Parse(99)
+        Dim ByteFill As Byte = 99
         ' Temp holds 5121 bytes because the array bound is inclusive. For Size 449,445,472 the
         ' division rounds to 87,782, plus 10 gives 87,792 chunks = 449,582,832 bytes. That is
         ' about 137 KB over Size and inside the 10,000,000 margin taken off in Do_ISO.
